@@ -156,7 +156,7 @@ Partial Public Class frmMain
         ' File layout: one VERSION line first, then the extension's own block.
         Dim writer As String = "VERSION=" + version + vbNewLine
         writer += master.buildConfigFile(False)
-        SaveTextToFile(writer, filepath, "")
+        mReadWrite.SaveTextToFile(writer, filepath, "")
     End Sub
 
     Private Sub SaveQuadroConfigFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveQuadroConfigFileToolStripMenuItem.Click
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                     ' and the save back to the loaded path pass False.
                     writer += tempextension.buildConfigFile(True)
                 Next
-                SaveTextToFile(writer, filePath, "")
+                mReadWrite.SaveTextToFile(writer, filePath, "")
                 MsgBox("File Saved", MsgBoxStyle.Information, "File Saved!")
             End If
         Catch ex As Exception
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                 For Each tempextension In mCustomCollection
                     writer += tempextension.buildConfigFile(False)
                 Next
-                SaveTextToFile(writer, filePath, "")
+                mReadWrite.SaveTextToFile(writer, filePath, "")
                 MsgBox("File Saved", MsgBoxStyle.Information, "File Saved!")
             End If
         Catch ex As Exception
@@ -384,7 +384,7 @@ Partial Public Class frmMain
                 With .usermgmtgensettings
                     Me.txtextDisplayName.Text = .extDisplayName
                     ' The attached line is chosen through SelectComboItem, not by setting Text.
-                    Me.cmbextAttachedLine.SelectedItem = SelectComboItem(Me.cmbextAttachedLine, .extAttachedLine)
+                    Me.cmbextAttachedLine.SelectedItem = mModels.SelectComboItem(Me.cmbextAttachedLine, .extAttachedLine)
                     Me.txtextPassword.Text = .extPassword
                     Me.txtextConfirmPassword.Text = .extConfirmPassword
                     Me.chkCallRelay.Checked = .callRelay
