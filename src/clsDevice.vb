@@ -293,12 +293,12 @@ Public Class clsDevice
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""username""" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
-        sb.Append("admin" + ControlChars.CrLf)
+        sb.Append(musername + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""passwd""" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
-        sb.Append("PASSWORD" + ControlChars.CrLf)
+        sb.Append(mpassword + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""cgiaction""" + ControlChars.CrLf)
@@ -471,7 +471,7 @@ Public Class clsDevice
             Dim target As New Uri(headerLine)
 
             Dim extensionFile As String = "VERSION=4.1.52"
-            MsgBox(postCaptcha(headerLine, "", "C:\Documents and Settings\jdoe\Desktop\Samples\Ext_302.txt"))
+            MsgBox(postCaptcha(headerLine, "", filepath))
         Catch e As Exception
             MsgBox(e.Message)
         End Try

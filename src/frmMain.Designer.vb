@@ -462,7 +462,6 @@ Partial Class frmMain
         Me.cmdPushToQuadro.Size = New System.Drawing.Size(23, 22)
         Me.cmdPushToQuadro.Text = "ToolStripButton1"
         Me.cmdPushToQuadro.ToolTipText = "Deploy to the Quadro"
-        Me.cmdPushToQuadro.Visible = False
         '
         'txtQuadroVersion
         '
