@@ -204,11 +204,12 @@ Public Class clsMasterSettings
 
     ''' <summary>
     ''' The name is matched case-insensitively in every listed group, and each group that has that
-    ''' property takes the value. usermgmtgensettings and lineSetting are not updated here.
+    ''' property takes the value. lineSetting is not updated here.
     ''' </summary>
     Public Sub ApplySettingsChanges(ByVal name As String, ByVal value As Object)
         Me.vms.ApplyChange(name, value)
         Me.UserSettings.ApplyChange(name, value)
+        Me.usermgmtgensettings.ApplyChange(name, value)
         Me.DND.ApplyChange(name, value)
         Me.hold.ApplyChange(name, value)
         Me.Redial.ApplyChange(name, value)

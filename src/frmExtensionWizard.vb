@@ -99,8 +99,8 @@ Public Class frmExtensionWizard
         ' e.Row is the new blank placeholder row, so Index - 1 is the row just entered and Index -
         ' 2 is the filled row before it.
         smartAdd(e.Row.Index - 2)
-        If mSipServerName <> "" Then dgViewItems.Item(7, e.Row.Index - 1).Value = mSipServerName
-        If mSipServerPort <> "" Then dgViewItems.Item(8, e.Row.Index - 1).Value = mSipServerPort
+        If mSipServerName <> "" Then dgViewItems.Item(8, e.Row.Index - 1).Value = mSipServerName
+        If mSipServerPort <> "" Then dgViewItems.Item(9, e.Row.Index - 1).Value = mSipServerPort
     End Sub
 
     Private Sub smartAdd(ByVal lastrow As Integer)
@@ -108,8 +108,8 @@ Public Class frmExtensionWizard
         ' No earlier row exists when the first row is added, so the stored values are kept.
         If lastrow < 0 Then Return
         Try
-            mSipServerName = dgViewItems.Item(7, lastrow).Value
-            mSipServerPort = dgViewItems.Item(8, lastrow).Value
+            mSipServerName = dgViewItems.Item(8, lastrow).Value
+            mSipServerPort = dgViewItems.Item(9, lastrow).Value
         Catch c As Exception
             MsgBox(c.Message)
         End Try

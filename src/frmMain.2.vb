@@ -121,7 +121,7 @@ Partial Public Class frmMain
         ' selected below.
         If newfile <> "" Then
             Me.Cursor = Cursors.WaitCursor
-            mReadWrite.GetFileContentsQuadroFile(newfile, Append, "")
+            mReadWrite.GetFileContentsQuadroFile(newfile, False, "")
             Me.txtQuadroVersion.Text = mReadWrite.Version
             loadConfig_UserSettings(Append)
             If Append = False Then
@@ -141,9 +141,15 @@ Partial Public Class frmMain
 
 
     Private Sub loadConfig_UserSettings(Optional ByVal Append As Boolean = False)
-        ' Assigning to the WithEvents field moves its event handlers over to the collection just
-        ' read.
-        mCustomCollection = mReadWrite.ExtensionCollection
+        ' Append adds the file's extensions to the list on screen. Otherwise, assigning to the
+        ' WithEvents field moves its event handlers over to the collection just read.
+        If Append Then
+            For Each item As clsMasterSettings In mReadWrite.ExtensionCollection
+                mCustomCollection.add(item)
+            Next
+        Else
+            mCustomCollection = mReadWrite.ExtensionCollection
+        End If
         fillFromcollection(, Append)
         mModels.SetupLineCombo(Me.cmbextAttachedLine, mCustomCollection)
 

@@ -49,7 +49,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub RemoveExtensionFromListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveExtensionFromListToolStripMenuItem.Click
+    Private Sub RemoveExtensionFromListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveExtensionFromListToolStripMenuItem.Click, cmdToolDeleteExt.Click
         Call deleteExts()
     End Sub
 
@@ -174,8 +174,8 @@ Partial Public Class frmMain
                 Dim writer As String = "VERSION=" + txtQuadroVersion.Text + vbNewLine
                 Dim tempextension As clsMasterSettings
                 For Each tempextension In mCustomCollection
-                    ' This path passes True to buildConfigFile, while the single-extension save
-                    ' and the save back to the loaded path pass False.
+                    ' Save As and the save back to the loaded path pass True, so line settings
+                    ' are kept; the single-extension save passes False.
                     writer += tempextension.buildConfigFile(True)
                 Next
                 mReadWrite.SaveTextToFile(writer, filePath, "")
@@ -228,7 +228,7 @@ Partial Public Class frmMain
                 Dim writer As String = "VERSION=" + txtQuadroVersion.Text + vbNewLine
                 Dim tempextension As clsMasterSettings
                 For Each tempextension In mCustomCollection
-                    writer += tempextension.buildConfigFile(False)
+                    writer += tempextension.buildConfigFile(True)
                 Next
                 mReadWrite.SaveTextToFile(writer, filePath, "")
                 MsgBox("File Saved", MsgBoxStyle.Information, "File Saved!")

@@ -59,7 +59,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub txtSipReg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSipReg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSipRegistration.CheckedChanged
         Try
             If SelLstItem() Is Nothing Then
                 Return
@@ -69,7 +69,7 @@ Partial Public Class frmMain
 
                 If lstViewItems.Items(i).Selected = True Then
                     With CType(lstViewItems.Items(i).Tag, clsMasterSettings).sipSettings
-                        control_Selected(.sipReg, sender.text)
+                        control_Selected(.sipReg, CBool(sender.checked))
                     End With
                 End If
 
@@ -139,7 +139,7 @@ Partial Public Class frmMain
 
                 If lstViewItems.Items(i).Selected = True Then
                     With CType(lstViewItems.Items(i).Tag, clsMasterSettings).sipAdvSettings
-                        control_Selected(.need_ping_server, sender.text)
+                        control_Selected(.ping_timeout, sender.text)
                     End With
                 End If
 

@@ -374,7 +374,7 @@ Partial Public Class frmMain
             pme = New clsPrintExtensions(mCustomCollection)
             With prnd
                 .Document = pme.pDoc
-                .ShowDialog()
+                If .ShowDialog() = DialogResult.OK Then pme.pDoc.Print()
             End With
 
         Catch ex As Exception

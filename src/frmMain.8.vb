@@ -74,7 +74,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AppendToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AppendToolStripMenuItem.Click
-        loadFile(True)
+        Try
+            loadFile(True)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
+        End Try
     End Sub
     Private Sub UploadOrderInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UploadOrderInformationToolStripMenuItem.Click
         Dim mReadme As New clsReadmefile

@@ -683,7 +683,7 @@ Partial Class frmMain
         Me.chkDNDNotify.Name = "chkDNDNotify"
         Me.chkDNDNotify.Size = New System.Drawing.Size(15, 14)
         Me.chkDNDNotify.TabIndex = 3
-        Me.chkDNDNotify.Tag = "dnd_notify"
+        Me.chkDNDNotify.Tag = "dnd_notify_on"
         Me.chkDNDNotify.UseVisualStyleBackColor = True
         '
         'txtUserDisplayName
@@ -1364,7 +1364,7 @@ Partial Class frmMain
         Me.txtExtensionToRedirectTo.Name = "txtExtensionToRedirectTo"
         Me.txtExtensionToRedirectTo.Size = New System.Drawing.Size(56, 20)
         Me.txtExtensionToRedirectTo.TabIndex = 25
-        Me.txtExtensionToRedirectTo.Tag = "ExtensionToRedirectTo"
+        Me.txtExtensionToRedirectTo.Tag = "extensionToRedirectFax"
         '
         'Label30
         '
@@ -1544,7 +1544,7 @@ Partial Class frmMain
         Me.cmbRingingDuration.Name = "cmbRingingDuration"
         Me.cmbRingingDuration.Size = New System.Drawing.Size(45, 21)
         Me.cmbRingingDuration.TabIndex = 17
-        Me.cmbRingingDuration.Tag = "RingingDuration"
+        Me.cmbRingingDuration.Tag = "ringDuration"
         '
         'Label39
         '
@@ -1766,7 +1766,7 @@ Partial Class frmMain
         Me.cmbMailBoxSize.Name = "cmbMailBoxSize"
         Me.cmbMailBoxSize.Size = New System.Drawing.Size(45, 21)
         Me.cmbMailBoxSize.TabIndex = 18
-        Me.cmbMailBoxSize.Tag = "RingingDuration"
+        Me.cmbMailBoxSize.Tag = "mailboxSize"
         '
         'Label46
         '
@@ -1823,7 +1823,6 @@ Partial Class frmMain
         Me.cmbextAttachedLine.Name = "cmbextAttachedLine"
         Me.cmbextAttachedLine.Size = New System.Drawing.Size(244, 21)
         Me.cmbextAttachedLine.TabIndex = 7
-        Me.cmbextAttachedLine.Tag = "dnd_duration"
         '
         'Label43
         '
@@ -2206,7 +2205,7 @@ Partial Class frmMain
         Me.cmbrtpPriority.Name = "cmbrtpPriority"
         Me.cmbrtpPriority.Size = New System.Drawing.Size(100, 21)
         Me.cmbrtpPriority.TabIndex = 19
-        Me.cmbrtpPriority.Tag = "RingingDuration"
+        Me.cmbrtpPriority.Tag = "rtpPriority"
         '
         'Label56
         '

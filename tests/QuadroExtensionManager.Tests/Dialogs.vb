@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' The tests answer the windows that open on one message loop, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Answers the modal windows that a job opens while it runs, as a user would: each message box is
 ''' read into Messages and answered with Reply, and every other window is handed to the answer
@@ -14,6 +17,14 @@ Public Class Dialogs
         mAnswer = answer
     End Sub
 
+    ''' <summary>
+    ''' Answers an open or save file dialog with the file given, as a user types it in.
+    ''' </summary>
+    Public Shared Sub PickFile(ByVal dialog As Form, ByVal file As String)
+        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+    End Sub
+
     Public Sub Run(ByVal job As Action)
         Dim handled As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
@@ -25,7 +36,8 @@ Public Class Dialogs
                                        Messages.Add(CStr(text.GetValue(f)))
                                        f.DialogResult = Reply
                                    ElseIf mAnswer IsNot Nothing Then
-                                       mAnswer(f)
+                                       ' Posted, so that a window the answer opens is answered too.
+                                       f.BeginInvoke(Sub() mAnswer(f))
                                    End If
                                Next
                            End Sub
