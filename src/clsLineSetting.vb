@@ -93,9 +93,9 @@ Imports System.Windows.Forms
         Try
             With Me
                 .SIPLine = row.Cells.Item(CIndex(dgv, "line")).Value
-                .extension = row.Cells.Item(CIndex(dgv, "colext")).Value
-                .sip_phonemodel = row.Cells.Item(CIndex(dgv, "phonemodel")).Value
-                .line_appearance = row.Cells.Item(CIndex(dgv, "lineappearance")).Value
+                .extension = row.Cells.Item(CIndex(dgv, "colExt")).Value
+                .sip_phonemodel = row.Cells.Item(CIndex(dgv, "PhoneModel")).Value
+                .line_appearance = row.Cells.Item(CIndex(dgv, "LineAppearance")).Value
                 .sip_username = row.Cells.Item(CIndex(dgv, "username")).Value
                 .sip_password = row.Cells.Item(CIndex(dgv, "password")).Value
                 msip_macaddress = row.Cells.Item(CIndex(dgv, "macaddress")).Value

@@ -50,7 +50,7 @@ Public Class clsMasterSettings
             .CreateCells(dgv)
             .Cells(CIndex(dgv, "colExt")).Value = Me.extensionNumber
             If Not Me.lineSetting Is Nothing Then
-                .Cells(CIndex(dgv, "macAddress")).Value = Me.lineSetting.sip_macaddress
+                .Cells(CIndex(dgv, "macaddress")).Value = Me.lineSetting.sip_macaddress
                 If master Is Nothing Then
                     .Cells(CIndex(dgv, "line")).Value = Me.lineSetting.SIPLine
                 Else
@@ -60,10 +60,10 @@ Public Class clsMasterSettings
                 End If
 
 
-                .Cells(CIndex(dgv, "phonemodel")).Value = Me.lineSetting.sip_phonemodel
+                .Cells(CIndex(dgv, "PhoneModel")).Value = Me.lineSetting.sip_phonemodel
                 ' An empty phone model falls back to defaultPhone.
                 If Me.lineSetting.sip_phonemodel = "" Then
-                    .Cells(CIndex(dgv, "phonemodel")).Value = defaultPhone
+                    .Cells(CIndex(dgv, "PhoneModel")).Value = defaultPhone
                 End If
             End If
 
@@ -78,7 +78,7 @@ Public Class clsMasterSettings
             ' "locext105".
             .Cells(CIndex(dgv, "username")).Value = "locext" & Me.extensionNumber
             .Cells(CIndex(dgv, "password")).Value = "locext" & Me.extensionNumber
-            .Cells(CIndex(dgv, "lineappearance")).Value = "2"
+            .Cells(CIndex(dgv, "LineAppearance")).Value = "2"
             .Tag = Me
         End With
         Return dgvr1

@@ -70,8 +70,8 @@ Public Class frmExtensionWizard
             Dim cell As DataGridViewCell = dgViewItems.Item(0, itm)
             ' In VB, Nothing compares equal to "", so blank cells and the trailing new-row
             ' placeholder are skipped.
-            If itm <> index AndAlso cell.Value <> "" Then
-                If item = "" Then Exit For
+            If itm <> index AndAlso CStr(cell.Value) <> "" Then
+                If CStr(item) = "" Then Exit For
 
                 ' CInt throws on non-numeric text; validateform catches it and shows it with
                 ' suffix "3".

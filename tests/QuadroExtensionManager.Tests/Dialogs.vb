@@ -25,6 +25,15 @@ Public Class Dialogs
         dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Answers a folder dialog with the folder given, as a user picks it and presses OK.
+    ''' </summary>
+    Public Shared Sub PickFolder(ByVal dialog As Form, ByVal folder As String)
+        Dim owner As FolderBrowserDialog = dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)
+        owner.SelectedPath = folder
+        dialog.DialogResult = DialogResult.OK
+    End Sub
+
     Public Sub Run(ByVal job As Action)
         Dim handled As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
