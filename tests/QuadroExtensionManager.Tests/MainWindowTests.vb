@@ -53,7 +53,7 @@ Public Class MainWindowTests
 
     ''' <summary>
     ''' J5 and J8: Load fills the list, Append adds another file's extensions to the list on screen
-    ''' (also to one made with New Extension), and Save writes every extension, line settings
+    ''' (also to one made with New Extension), the lines they use are marked, and Save writes every extension, line settings
     ''' included, to the file shown as loaded.
     ''' </summary>
     <Fact> Public Sub LoadAppendAndSaveThroughTheMenus()
@@ -70,6 +70,7 @@ Public Class MainWindowTests
         load.Run(Sub() main.LoadQuadroConfigFileToolStripMenuItem.PerformClick())
         Assert.Contains("File Loaded", load.Messages)
         Assert.Equal({"201 Reception", "202 Front desk"}, Listed(main))
+        Assert.Contains("IP Line 2 -- Line being used by 202", main.cmbextAttachedLine.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         Dim appendSecond As New Dialogs(Sub(f) Dialogs.PickFile(f, second))
         appendSecond.Run(Sub() main.AppendToolStripMenuItem.PerformClick())
         Assert.Equal({"201 Reception", "202 Front desk", "203 Stores"}, Listed(main))
