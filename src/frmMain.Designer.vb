@@ -2681,7 +2681,6 @@ Partial Class frmMain
         Me.SaveToolStripMenuItem.Name = "SaveToolStripMenuItem"
         Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(245, 22)
         Me.SaveToolStripMenuItem.Text = "Save"
-        Me.SaveToolStripMenuItem.Visible = False
         '
         'SaveQuadroConfigFileToolStripMenuItem
         '
@@ -2828,7 +2827,6 @@ Partial Class frmMain
         Me.HelpFileToolStripMenuItem.Name = "HelpFileToolStripMenuItem"
         Me.HelpFileToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.HelpFileToolStripMenuItem.Text = "Help File"
-        Me.HelpFileToolStripMenuItem.Visible = False
         '
         'StatusStrip1
         '

@@ -71,6 +71,7 @@ Public Class KeyTests
                                     End Sub)
         aboutBox.Run(Sub() main.AboutToolStripMenuItem.PerformClick())
         Assert.Equal({"About Quadro Manager", "obsaTia Solutions ltd", "Version 1.65"}, about)
+        Assert.True(main.HelpFileToolStripMenuItem.Available)
         Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "documents", "Quadro Manager.pdf")))
     End Sub
 End Class

@@ -75,6 +75,7 @@ Public Class MainWindowTests
         appendSecond.Run(Sub() main.AppendToolStripMenuItem.PerformClick())
         Assert.Equal({"201 Reception", "202 Front desk", "203 Stores"}, Listed(main))
 
+        Assert.True(main.SaveToolStripMenuItem.Available AndAlso main.SaveToolStripMenuItem.Enabled)
         Dim save As New Dialogs
         save.Run(Sub() main.SaveToolStripMenuItem.PerformClick())
         Assert.Contains("File Saved", save.Messages)
