@@ -54,6 +54,17 @@ Public Module MainWindow
         Return answers.Messages
     End Function
 
+    ''' <summary>
+    ''' The main window with extensions 201 Reception, 202 Front desk and 203 Stores listed.
+    ''' </summary>
+    Public Function ThreeExtensions() As frmMain
+        Dim main As frmMain = Start()
+        AddExtension(main, "201", "Reception")
+        AddExtension(main, "202", "Front desk")
+        AddExtension(main, "203", "Stores")
+        Return main
+    End Function
+
     Public Function Listed(ByVal main As frmMain) As String()
         Return main.lstViewItems.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " " & i.SubItems(1).Text).ToArray()
     End Function

@@ -123,10 +123,7 @@ Public Class MainWindowTests
     ''' extension.
     ''' </summary>
     <Fact> Public Sub ApplyValueToSelectedExtensions()
-        Dim main As frmMain = MainWindow.Start()
-        AddExtension(main, "201", "Reception")
-        AddExtension(main, "202", "Front desk")
-        AddExtension(main, "203", "Stores")
+        Dim main As frmMain = ThreeExtensions()
         Dim tagged As New List(Of Control)
         Dim walk As Action(Of Control) = Sub(c)
                                              If c.ContextMenuStrip Is main.cntxtUpdateListItems AndAlso c.Tag IsNot Nothing Then tagged.Add(c)
@@ -162,10 +159,7 @@ Public Class MainWindowTests
     ''' J9: the toolbar's Remove removes the selected extensions, and Clear list empties the list.
     ''' </summary>
     <Fact> Public Sub RemoveSelectedAndClearList()
-        Dim main As frmMain = MainWindow.Start()
-        AddExtension(main, "201", "Reception")
-        AddExtension(main, "202", "Front desk")
-        AddExtension(main, "203", "Stores")
+        Dim main As frmMain = ThreeExtensions()
         SelectRows(main, 0, 2)
         main.cmdToolDeleteExt.PerformClick()
         Assert.Equal({"202 Front desk"}, Listed(main))

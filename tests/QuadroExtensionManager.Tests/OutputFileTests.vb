@@ -4,14 +4,6 @@
 ''' through clsSaveBuild, the class the handlers call.
 ''' </summary>
 Public Class OutputFileTests
-    Private Shared Function ThreeExtensions() As frmMain
-        Dim main As frmMain = MainWindow.Start()
-        AddExtension(main, "201", "Reception")
-        AddExtension(main, "202", "Front desk")
-        AddExtension(main, "203", "Stores")
-        Return main
-    End Function
-
     ''' <summary>
     ''' J11: Save this extension to file writes the version line and that extension's settings.
     ''' </summary>
