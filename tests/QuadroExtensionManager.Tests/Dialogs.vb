@@ -5,12 +5,11 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Answers the modal windows that a job opens while it runs, as a user would: each message box is
-''' read into Messages and answered with Reply, and every other window is handed to the answer
-''' the test gives, which fills it in and closes it.
+''' read into Messages and answered Yes, which the program's callers take as OK as well, and every
+''' other window is handed to the answer the test gives, which fills it in and closes it.
 ''' </summary>
 Public Class Dialogs
     Public ReadOnly Messages As New List(Of String)
-    Public Reply As DialogResult = DialogResult.Yes
     Private ReadOnly mAnswer As Action(Of Form)
 
     Public Sub New(Optional ByVal answer As Action(Of Form) = Nothing)
@@ -43,7 +42,7 @@ Public Class Dialogs
                                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                    If text IsNot Nothing Then
                                        Messages.Add(CStr(text.GetValue(f)))
-                                       f.DialogResult = Reply
+                                       f.DialogResult = DialogResult.Yes
                                    ElseIf mAnswer IsNot Nothing Then
                                        ' Posted, so that a window the answer opens is answered too.
                                        f.BeginInvoke(Sub() mAnswer(f))
