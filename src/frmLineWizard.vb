@@ -4,6 +4,7 @@ Public Class frmLineWizard
 
     Private mVersion As String = ""
     Private misProVersion As Boolean = False
+    Private formloaded As Boolean = False
 
     ''' <summary>
     ''' The items in col are changed in place when the grid is saved back.
@@ -41,6 +42,7 @@ Public Class frmLineWizard
                 Me.dgViewItems.Rows.Add(item.asDataGridLineViewRow(Me.dgViewItems, "", item))
             Next
         End If
+        formloaded = True
     End Sub
 
 
@@ -181,6 +183,9 @@ Public Class frmLineWizard
     ''' Saving here clears the deleted extension's line setting.
     ''' </summary>
     Private Sub dgViewItems_UserDeletedRow(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgViewItems.UserDeletedRow
+        ' Skips UserDeletedRow events raised while the form's controls are created, before Load
+        ' adds the rows.
+        If Not formloaded Then Return
         Me.SaveToCollection()
     End Sub
 End Class

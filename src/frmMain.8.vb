@@ -62,6 +62,8 @@ Partial Public Class frmMain
             Dim mLineWizard As New frmLineWizard(mProEdition, txtQuadroVersion.Text, mCustomCollection)
             mLineWizard.ShowDialog()
             For Each mItem As clsMasterSettings In mCustomCollection
+                ' An extension whose row was deleted in the builder has no line setting.
+                If mItem.lineSetting Is Nothing Then Continue For
                 Dim mAttachLine As String = "IP Line " & mItem.lineSetting.SIPLine
                 If mItem.usermgmtgensettings.extAttachedLine = mAttachLine OrElse mItem.lineSetting.SIPLine = "" Then Continue For
                 mItem.usermgmtgensettings.extAttachedLine = mAttachLine

@@ -71,4 +71,42 @@ Public Class BuilderTests
         Assert.Contains("commit=1", written(1))
         Assert.Equal("IP Line 5", Extension(main, 0).usermgmtgensettings.extAttachedLine)
     End Sub
+
+    ''' <summary>
+    ''' J18: the Line Builder shows the loaded phone model and MAC address, and Finished without
+    ''' edits keeps them for Save; a deleted row clears that extension's line, and closing still
+    ''' attaches the others' lines.
+    ''' </summary>
+    <Fact> Public Sub LineBuilderKeepsLoadedLineSettings()
+        Dim main As frmMain = MainWindow.Start()
+        Dim file As String = WriteSample(TwoExtensions & "extension.201.linesettings.sip_macaddress=00:04:13:aa:bb:cc" & vbCrLf)
+        Dim load As New Dialogs(Sub(f) Dialogs.PickFile(f, file))
+        load.Run(Sub() main.LoadQuadroConfigFileToolStripMenuItem.PerformClick())
+        Dim shown As Object() = Nothing
+        Dim answers As New Dialogs(Sub(f)
+                                       Dim wizard As frmLineWizard = f
+                                       shown = {wizard.dgViewItems.Item("macaddress", 0).Value, wizard.dgViewItems.Item("PhoneModel", 0).Value}
+                                       wizard.cmdFinished.PerformClick()
+                                   End Sub)
+        answers.Run(Sub() main.LineBuilderToolStripMenuItem.PerformClick())
+        Assert.Equal({"00:04:13:aa:bb:cc", "Snom 320"}, shown)
+        Dim save As New Dialogs
+        save.Run(Sub() main.SaveToolStripMenuItem.PerformClick())
+        Assert.Contains("extension.201.linesettings.sip_phonemodel=Snom 320", System.IO.File.ReadAllText(file))
+        Assert.Contains("extension.201.linesettings.sip_macaddress=00:04:13:aa:bb:cc", System.IO.File.ReadAllText(file))
+
+        Dim delete As New Dialogs(Sub(f)
+                                      Dim wizard As frmLineWizard = f
+                                      Dim grid As DataGridView = wizard.dgViewItems
+                                      Dim row As DataGridViewRow = grid.Rows(0)
+                                      grid.Rows.RemoveAt(0)
+                                      GetType(frmLineWizard).GetMethod("dgViewItems_UserDeletedRow", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(wizard, {grid, New DataGridViewRowEventArgs(row)})
+                                      grid.Item("line", 0).Value = "5"
+                                      wizard.cmdFinished.PerformClick()
+                                  End Sub)
+        delete.Run(Sub() main.LineBuilderToolStripMenuItem.PerformClick())
+        Assert.Empty(delete.Messages)
+        Assert.Null(Extension(main, 0).lineSetting)
+        Assert.Equal("IP Line 5", Extension(main, 1).usermgmtgensettings.extAttachedLine)
+    End Sub
 End Class
