@@ -196,4 +196,22 @@ Public Class MainWindowTests
         cancel.Run(Sub() main.cmdToolStripClone.PerformClick())
         Assert.Equal(2, main.lstViewItems.Items.Count)
     End Sub
+
+    ''' <summary>
+    ''' J21: "/u=&lt;package&gt;" starts Windows Installer (the stand-in .ci/run puts at /msiexec.exe)
+    ''' with "/i &lt;package&gt;" and ends the program.
+    ''' </summary>
+    <Fact> Public Sub UninstallArgumentStartsWindowsInstallerAndEnds()
+        Dim log As String = Path.Combine(NewFolder(), "msiexec.log")
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QuadroExtensionManager.exe") & """ /u=QuadroManager.msi") With {.UseShellExecute = False}
+        start.EnvironmentVariables("MSIEXEC_LOG") = log
+        Using program As Process = Process.Start(start)
+            Assert.True(program.WaitForExit(60000))
+        End Using
+        For i As Integer = 1 To 50
+            If File.Exists(log) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal("/i QuadroManager.msi", File.ReadAllText(log).Trim())
+    End Sub
 End Class
