@@ -193,7 +193,7 @@ Public Class clsDevice
         postdata = "?"
         If Not querystring Is Nothing Then
             For Each key As String In querystring.Keys
-                postdata += key + "=" + querystring.Get(key) + "&"
+                postdata += WebUtility.UrlEncode(key) + "=" + WebUtility.UrlEncode(querystring.Get(key)) + "&"
             Next
         End If
         Dim requestUri As New Uri(url + postdata)
@@ -244,14 +244,19 @@ Public Class clsDevice
             requestStream.Write(chunk, 0, bytesRead)
             bytesRead = inputFile.Read(chunk, 0, chunk.Length)
         Loop
+        inputFile.Close()
 
         ' Write out the trailing boundary
         requestStream.Write(boundaryBytes, 0, boundaryBytes.Length)
+        requestStream.Close()
         Dim response As WebResponse = request.GetResponse()
         Dim s As Stream = response.GetResponseStream()
         Dim sr As New StreamReader(s)
 
-        Return sr.ReadToEnd()
+        Dim reply As String = sr.ReadToEnd()
+        sr.Close()
+        response.Close()
+        Return reply
     End Function
 
     Public Function postCaptcha(ByVal path As String, ByVal strApiKey As String, ByVal strCaptchaFile As String) As String
@@ -307,10 +312,9 @@ Public Class clsDevice
         sb.Append("do_upload" + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
-        sb.Append("Content-Disposition: form-data; name=""upload_file""; filename=""" + strCaptchaFile + ControlChars.CrLf)
+        sb.Append("Content-Disposition: form-data; name=""upload_file""; filename=""" + strCaptchaFile + """" + ControlChars.CrLf)
         sb.Append("Content-Type: application/octet-stream" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
-        sb.Append(ControlChars.Lf)
 
         fileReader = New BinaryReader(File.OpenRead(strCaptchaFile))
 
@@ -320,9 +324,9 @@ Public Class clsDevice
 
         tempContent = utf8.GetBytes(sb.ToString)
 
-        newLineContent = utf8.GetBytes(ControlChars.Lf + ControlChars.CrLf + ControlChars.Lf + "-----------------------------19536BCB0FC9--" + ControlChars.CrLf + ControlChars.Lf)
+        newLineContent = utf8.GetBytes(ControlChars.CrLf + "-----------------------------19536BCB0FC9--" + ControlChars.CrLf)
 
-        ReDim content(tempContent.Length + fileContent.Length + newLineContent.Length)
+        ReDim content(tempContent.Length + fileContent.Length + newLineContent.Length - 1)
 
         Buffer.BlockCopy(tempContent, 0, content, 0, tempContent.Length)
         Buffer.BlockCopy(fileContent, 0, content, tempContent.Length, fileContent.Length)
@@ -387,12 +391,12 @@ Public Class clsDevice
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""username""" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
-        sb.Append("admin" + ControlChars.CrLf)
+        sb.Append(musername + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""passwd""" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
-        sb.Append("PASSWORD" + ControlChars.CrLf)
+        sb.Append(mpassword + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
         sb.Append("Content-Disposition: form-data; name=""cgiaction""" + ControlChars.CrLf)
@@ -402,12 +406,14 @@ Public Class clsDevice
 
         tempContent = utf8.GetBytes(sb.ToString)
 
-        ReDim content(tempContent.Length)
+        ReDim content(tempContent.Length - 1)
 
         Buffer.BlockCopy(tempContent, 0, content, 0, tempContent.Length)
 
         request.ContentLength = content.Length
         requestStream = request.GetRequestStream()
+        requestStream.Write(content, 0, content.Length)
+        requestStream.Close()
 
         response = request.GetResponse()
         streamResponse = response.GetResponseStream()
@@ -452,6 +458,9 @@ Public Class clsDevice
            New System.IO.StreamReader(getResp.GetResponseStream())
 
         Dim content As String = sr.ReadLine
+        sr.Close()
+        getResp.Close()
+        If content Is Nothing Then Return "False"
 
         For Each item As String In content.Split(";")
             If item.Contains("Software") Then
@@ -487,7 +496,7 @@ Public Class clsDevice
             port = mHostPort
         End If
         Dim address As String = Me.mHostAddress & ":" & port & _
-        "/hiddenputconf.cgi?username=" & musername & "&passwd=" & mpassword & "&cgiaction=do_getinfo"
+        "/hiddenputconf.cgi?username=" & WebUtility.UrlEncode(musername) & "&passwd=" & WebUtility.UrlEncode(mpassword) & "&cgiaction=do_getinfo"
         If address.Contains("http://") = False Then
             If mIsSecure = True Then
                 address = "https://" & address
@@ -515,7 +524,7 @@ Public Class clsDevice
             port = mHostPort
         End If
         Dim address As String = Me.mHostAddress & ":" & port & _
-        "/hiddenputconf.cgi?username=" & musername & "&passwd=" & mpassword & "&cgiaction=do_upload"
+        "/hiddenputconf.cgi?username=" & WebUtility.UrlEncode(musername) & "&passwd=" & WebUtility.UrlEncode(mpassword) & "&cgiaction=do_upload"
         If address.Contains("http://") = False Then
             If mIsSecure = True Then
                 address = "https://" & address
@@ -576,6 +585,8 @@ Public Class clsDevice
             getResp = DirectCast(getReq.GetResponse(), HttpWebResponse)
             sr = New System.IO.StreamReader(getResp.GetResponseStream())
             content = sr.ReadLine
+            sr.Close()
+            getResp.Close()
 
             For Each line In content.Split(";")
                 If line.Contains("Software") Then
@@ -628,7 +639,7 @@ Public Class clsDevice
     End Function
 
     Public Function getWebRequest()
-        Dim headerLine As String = "http://10.69.69.230/hiddenputconf.cgi?username=admin&passwd=PASSWORD&cgiaction=do_save"
+        Dim headerLine As String = asHTML_upload2() & "?username=" & WebUtility.UrlEncode(musername) & "&passwd=" & WebUtility.UrlEncode(mpassword) & "&cgiaction=do_save"
         Dim sr As System.IO.StreamReader
         Dim getReq = CType(WebRequest.Create(headerLine), HttpWebRequest)
         Dim getResp = CType(getReq.GetResponse(), HttpWebResponse)

@@ -58,7 +58,7 @@ Public Class PbxStandIn
         Dim fields As New Dictionary(Of String, String)
         Dim fileName As String = Nothing
         For Each key As String In context.Request.QueryString.AllKeys
-            fields(key) = context.Request.QueryString(key)
+            If key IsNot Nothing Then fields(key) = context.Request.QueryString(key)
         Next
         If context.Request.HasEntityBody Then
             Dim body As String
@@ -98,8 +98,8 @@ Public Class PbxStandIn
     End Function
 
     ''' <summary>
-    ''' Reads a multipart/form-data body. clsDevice ends the file's header with an extra LF and
-    ''' closes the file with LF CR LF LF before the last boundary, so those are taken off again.
+    ''' Reads a multipart/form-data body: each part's value ends with the CR LF before the next
+    ''' boundary.
     ''' </summary>
     Private Shared Sub ReadForm(ByVal contentType As String, ByVal body As String, ByVal fields As Dictionary(Of String, String), ByRef fileName As String)
         Dim at As Integer = If(contentType, "").IndexOf("boundary=")
@@ -114,12 +114,9 @@ Public Class PbxStandIn
             Dim content As String = part.Substring(headerEnd + 4)
             Dim fileAt As Integer = header.IndexOf("filename=""")
             If fileAt >= 0 Then
-                fileName = header.Substring(fileAt + 10).Split(""""c, ControlChars.Cr, ControlChars.Lf)(0).Split("\"c, "/"c).Last()
-                If content.StartsWith(vbLf) Then content = content.Substring(1)
-                If content.EndsWith(vbLf & vbCrLf & vbLf) Then content = content.Substring(0, content.Length - 4)
-            ElseIf content.EndsWith(vbCrLf) Then
-                content = content.Substring(0, content.Length - 2)
+                fileName = header.Substring(fileAt + 10).Split(""""c)(0).Split("\"c, "/"c).Last()
             End If
+            If content.EndsWith(vbCrLf) Then content = content.Substring(0, content.Length - 2)
             fields(name) = content
         Next
     End Sub
