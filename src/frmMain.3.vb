@@ -296,6 +296,7 @@ Partial Public Class frmMain
     Private Function getItems() As Collection
         Dim temp As New Collection
         Dim tempitem As ListViewItem
+        If mShowingExtension Then Return temp
         For n As Integer = 0 To lstViewItems.Items.Count - 1
             tempitem = lstViewItems.Items(n)
             If tempitem.Selected Then
@@ -308,6 +309,7 @@ Partial Public Class frmMain
     ''' obj is ByRef, so the caller's variable is replaced only when the new value differs.
     ''' </summary>
     Private Sub control_Selected(ByRef obj As Object, ByVal value As Object)
+        If mShowingExtension Then Exit Sub
         Try
             If obj = value Then Exit Sub
             obj = value
@@ -329,15 +331,15 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Setting each control here fires its TextChanged or CheckedChanged handler. The checkbox
-    ''' handlers below then copy the shown value onto every selected extension, not only the one
-    ''' displayed.
+    ''' Setting each control here fires its TextChanged or CheckedChanged handler; while
+    ''' mShowingExtension is set, those handlers change no extension.
     ''' </summary>
     Private Sub lstViewItems_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstViewItems.SelectedIndexChanged
         Try
             mSelectedExtension = SelLstItem()
             If mSelectedExtension Is Nothing Then Exit Sub
             lblExtName.Text = mSelectedExtension.ToString()
+            mShowingExtension = True
             With mSelectedExtension
                 'vms
                 Me.cmbmaxMailDuration.Text = .vms.maxMailDuration
@@ -448,6 +450,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+        mShowingExtension = False
     End Sub
 
     Private Sub txtUserDisplayName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUserDisplayName.TextChanged

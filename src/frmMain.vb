@@ -53,4 +53,9 @@ Partial Public Class frmMain
     ''' extension has been selected yet.
     ''' </summary>
     Private mSelectedExtension As clsMasterSettings
+    ''' <summary>
+    ''' True while the tabs are filled from the selected extension, so that the change handlers
+    ''' this fires write nothing.
+    ''' </summary>
+    Private mShowingExtension As Boolean = False
 End Class

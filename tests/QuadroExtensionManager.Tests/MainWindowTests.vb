@@ -116,6 +116,9 @@ Public Class MainWindowTests
         Assert.Equal("Front desk", main.txtUserDisplayName.Text)
         Assert.Equal("30 min", main.cmbDND_Duration.Text)
         Assert.False(main.chkSipRegistration.Checked)
+        main.chkRemoteExtEnabled.Checked = True
+        SelectRows(main, 0, 1)
+        Assert.Equal({"False", "True"}, {ext.UserSettings.remoteExtEnable, Extension(main, 1).UserSettings.remoteExtEnable})
     End Sub
 
     ''' <summary>
