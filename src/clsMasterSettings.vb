@@ -74,10 +74,12 @@ Public Class clsMasterSettings
             End If
 
             .Cells(CIndex(dgv, "userDisplayName")).Value = Me.UserSettings.UserDisplayName
-            ' Username and password are both derived from the number, e.g. extension 105 gives
-            ' "locext105".
+            ' The username is derived from the number, e.g. extension 105 gives "locext105"; the
+            ' password is random, so it can't be guessed from the number.
             .Cells(CIndex(dgv, "username")).Value = "locext" & Me.extensionNumber
-            .Cells(CIndex(dgv, "password")).Value = "locext" & Me.extensionNumber
+            Dim passwordBytes(5) As Byte
+            System.Security.Cryptography.RandomNumberGenerator.Create().GetBytes(passwordBytes)
+            .Cells(CIndex(dgv, "password")).Value = BitConverter.ToString(passwordBytes).Replace("-", "")
             .Cells(CIndex(dgv, "LineAppearance")).Value = "2"
             .Tag = Me
         End With

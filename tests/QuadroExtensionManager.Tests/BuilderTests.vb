@@ -85,11 +85,13 @@ Public Class BuilderTests
         Dim shown As Object() = Nothing
         Dim answers As New Dialogs(Sub(f)
                                        Dim wizard As frmLineWizard = f
-                                       shown = {wizard.dgViewItems.Item("macaddress", 0).Value, wizard.dgViewItems.Item("PhoneModel", 0).Value}
+                                       shown = {wizard.dgViewItems.Item("macaddress", 0).Value, wizard.dgViewItems.Item("PhoneModel", 0).Value, wizard.dgViewItems.Item("password", 0).Value}
                                        wizard.cmdFinished.PerformClick()
                                    End Sub)
         answers.Run(Sub() main.LineBuilderToolStripMenuItem.PerformClick())
-        Assert.Equal({"00:04:13:aa:bb:cc", "Snom 320"}, shown)
+        Assert.Equal({"00:04:13:aa:bb:cc", "Snom 320"}, shown.Take(2))
+        Assert.Matches("^[0-9A-F]{12}$", shown(2))
+        Assert.NotEqual("locext201", shown(2))
         Dim save As New Dialogs
         save.Run(Sub() main.SaveToolStripMenuItem.PerformClick())
         Assert.Contains("extension.201.linesettings.sip_phonemodel=Snom 320", System.IO.File.ReadAllText(file))
