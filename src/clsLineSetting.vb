@@ -152,6 +152,7 @@ Imports System.Windows.Forms
         If Trim(Me.sip_macaddress) <> "" And Trim(Me.sip_macaddress) <> "00:00:00:00:00:00" Then
             str.AppendLine(template & String.Format(".{0}={1}", "sip_macaddress", Me.sip_macaddress))
         Else
+            MacAddressSkipped = True
             str.AppendLine(template & String.Format(".{0}={1}", "sip_macaddress", ""))
         End If
 

@@ -163,7 +163,7 @@ Public Class clsModels
         If extension <> master.extensionNumber Then
             For Each item As clsAttachedLines In cmb.Items
                 If item.UsedByExt <> "" Then
-                    If LCase(item.UsedByExt) = LCase(extension) Then
+                    If item Is cmb.SelectedItem Then
                         Throw New Exception("This line has already been assigned to extention " & item.UsedByExt)
                     End If
                 End If

@@ -28,7 +28,6 @@ Public Class frmLineWizard
             MsgBox(ex.Message)
 
         End Try
-        Me.Close()
     End Sub
 
     Private Sub frmLineWizard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -107,6 +106,9 @@ Public Class frmLineWizard
 
                 If nomacaddress = True Or noSIPaddress = True Then
                     Message = "Please note:" & vbNewLine
+                End If
+                If nomacaddress = True Then
+                    Message += "One or more lines were saved without a MAC address" & vbNewLine
                 End If
                 If noSIPaddress = True Then
                     Message += "One or more lines were exluded because they contained an invalid number" & vbNewLine
