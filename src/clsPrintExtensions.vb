@@ -32,7 +32,10 @@ Public Class clsPrintExtensions
             .Graphics.DrawString(Now.ToLongDateString, mFont, Brushes.Black, leftMargin + 20, yPos)
             Dim fontConsolas As Font = New Font("arial", 8, FontStyle.Regular)
             yPos += mFont.GetHeight(ev.Graphics) / 1.5
+            fontConsolas.Dispose()
         End With
+        Brush.Dispose()
+        linePen.Dispose()
         Me.yPos = yPos + 50
     End Sub
 
@@ -43,6 +46,8 @@ Public Class clsPrintExtensions
         With ev
             .Graphics.DrawLine(linePen, leftMargin, Me.yPos, rightMargin, Me.yPos)
         End With
+        Brush.Dispose()
+        linePen.Dispose()
     End Sub
 
     Private Sub printBody(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
@@ -62,9 +67,10 @@ Public Class clsPrintExtensions
         ev.Graphics.DrawString("Ext No.", fontTableHeader, Brushes.Black, leftMargin, Me.yPos, New StringFormat)
         ev.Graphics.DrawString("Extension Name", fontTableHeader, Brushes.Black, qtrPage, Me.yPos, New StringFormat)
         ev.Graphics.DrawString("Attached Line", fontTableHeader, Brushes.Black, qtrPage * 3, Me.yPos, New StringFormat)
+        fontTableHeader.Dispose()
         Me.yPos += mFont.GetHeight(ev.Graphics)
         topMargin = Me.yPos + 10
-        linesAvailable = (ev.MarginBounds.Height - topMargin) / mFont.GetHeight(ev.Graphics)
+        linesAvailable = (ev.MarginBounds.Height - topMargin) / (mFont.GetHeight(ev.Graphics) + 3)
         While count < linesAvailable
             If mcount > mCol.Count - 1 Then
                 ev.HasMorePages = False
@@ -85,10 +91,11 @@ Public Class clsPrintExtensions
             mcount += 1
             count += 1
         End While
-        If count <= mCol.Count - 1 Then
+        If mcount <= mCol.Count - 1 Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False
+            mcount = 0
         End If
     End Sub
 End Class

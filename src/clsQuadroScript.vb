@@ -714,11 +714,11 @@ End Class
         End Get
         Set(ByVal Value As String)
             ' The check compares against whatever mSipPassword holds at this moment, so
-            ' sipPassword must be assigned before sipConfirmPassword. Both sides are trimmed
-            ' and lower-cased, so " Abc" matches "abc". On a mismatch the exception leaves the
+            ' sipPassword must be assigned before sipConfirmPassword. Both sides are trimmed,
+            ' so " Abc" matches "Abc" but not "abc". On a mismatch the exception leaves the
             ' previous confirmation unchanged. Changing sipPassword afterwards does not
             ' re-check or clear the confirmation.
-            If LCase(Trim(Value)) <> LCase(Trim(mSipPassword)) Then ' Password does not match
+            If Trim(Value) <> Trim(mSipPassword) Then ' Password does not match
                 Throw New Exception("Password does not match please enter again")
             End If
             mSipConfirmPassword = Trim(Value)
@@ -810,10 +810,10 @@ End Class
         End Get
         Set(ByVal Value As String)
             ' Same rule as the SIP confirmation: extPassword must already hold the intended
-            ' value. The comparison is trimmed and case-insensitive, and a mismatch throws
+            ' value. The comparison is trimmed and case-sensitive, and a mismatch throws
             ' before anything is stored. A later change to extPassword leaves mConfirmPassword
             ' as it was.
-            If LCase(Trim(Value)) <> LCase(Trim(mExtPassword)) Then ' Password does not match
+            If Trim(Value) <> Trim(mExtPassword) Then ' Password does not match
                 Throw New Exception("Password does not match please enter again")
             End If
             mConfirmPassword = Trim(Value)

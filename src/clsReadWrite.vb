@@ -33,7 +33,7 @@ Public Class clsReadWrite
             Dim sb As String = objReader.ReadToEnd()
             objReader.Close()
             'replace all new lines
-            sb.Replace(vbCrLf, vbLf)
+            sb = sb.Replace(vbCrLf, vbLf)
             ReadInQuadroScript(sb, append)
         Catch Ex As Exception
             ErrInfo = Ex.Message

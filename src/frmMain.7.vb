@@ -357,6 +357,8 @@ Partial Public Class frmMain
                 .WindowState = FormWindowState.Maximized
                 .ShowDialog()
             End With
+            ppd.Dispose()
+            pme.pDoc.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -547,8 +549,9 @@ Partial Public Class frmMain
 
             filename = folder & "\Quadro_Manager_Extensions.txt"
             ' cnt is reset because this loop applies the same one-extension trial limit as the
-            ' loop above.
+            ' loop above, and Files because this loop counts the same extensions again.
             cnt = 0
+            Files = 0
             BuildLCF = ""
             For Each mCust As clsMasterSettings In mCustomCollection
                 With mCust

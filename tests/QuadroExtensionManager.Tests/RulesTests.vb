@@ -32,16 +32,16 @@ Public Class RulesTests
     End Sub
 
     ''' <summary>
-    ''' A confirmation must match its password, trimmed and in any letter case; a mismatch keeps
-    ''' the old confirmation.
+    ''' A confirmation must match its password, trimmed and in the same letter case; a mismatch
+    ''' keeps the old confirmation.
     ''' </summary>
     <Fact> Public Sub PasswordConfirmations()
         Dim ext As New clsMasterSettings(105)
         ext.sipSettings.sipPassword = "Secret"
-        ext.sipSettings.sipConfirmPassword = " secret "
-        Assert.Equal("secret", ext.sipSettings.sipConfirmPassword)
+        ext.sipSettings.sipConfirmPassword = " Secret "
+        Assert.Equal("Secret", ext.sipSettings.sipConfirmPassword)
         Assert.Equal("Password does not match please enter again", Assert.Throws(Of Exception)(Sub() ext.sipSettings.sipConfirmPassword = "other").Message)
-        Assert.Equal("secret", ext.sipSettings.sipConfirmPassword)
+        Assert.Equal("Secret", ext.sipSettings.sipConfirmPassword)
         ext.usermgmtgensettings.extPassword = "1234"
         Assert.Throws(Of Exception)(Sub() ext.usermgmtgensettings.extConfirmPassword = "9999")
         Assert.Equal("default", ext.usermgmtgensettings.extConfirmPassword)
