@@ -29,7 +29,7 @@ Imports System.Text
     ''' comparison. A non-numeric second segment throws here uncaught.
     ''' </summary>
     Public Sub newReadIn(ByVal quadroScript As String, ByVal findProperty As String)
-        For Each x In quadroScript.Split(ChrW(13))
+        For Each x In quadroScript.Split(ControlChars.Cr)
             Dim extension As String = Trim(x.Split("."c)(0))
             extension = Strings.Right(extension, Len("extension"))
             If LCase(extension) = "extension" Then
@@ -53,8 +53,8 @@ Imports System.Text
         Dim t As Type = Me.GetType
         Try
             For Each pp In t.GetProperties
-                Dim aa() As Object = pp.GetCustomAttributes(GetType(QuadroSetting), True)
-                If aa.Length > 0 Then
+                Dim attributes() As Object = pp.GetCustomAttributes(GetType(QuadroSetting), True)
+                If attributes.Length > 0 Then
                     Dim str As String = CStr(pp.GetValue(Me, Nothing))
                     ' Booleans become "ON", and False becomes an empty value.
                     If Not str = Nothing Then

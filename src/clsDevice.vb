@@ -259,7 +259,7 @@ Public Class clsDevice
         Return reply
     End Function
 
-    Public Function postCaptcha(ByVal path As String, ByVal strApiKey As String, ByVal strCaptchaFile As String) As String
+    Public Function postUploadForm(ByVal path As String, ByVal strApiKey As String, ByVal uploadFilePath As String) As String
 
         Dim content As Byte()
         Dim fileContent As Byte()
@@ -274,8 +274,6 @@ Public Class clsDevice
         Dim response As HttpWebResponse
 
         Dim requestStream As Stream
-
-        Dim bytesSent As Integer
 
         Dim chunkSizeBytes As Integer
 
@@ -312,11 +310,11 @@ Public Class clsDevice
         sb.Append("do_upload" + ControlChars.CrLf)
 
         sb.Append("-----------------------------19536BCB0FC9" + ControlChars.CrLf)
-        sb.Append("Content-Disposition: form-data; name=""upload_file""; filename=""" + strCaptchaFile + """" + ControlChars.CrLf)
+        sb.Append("Content-Disposition: form-data; name=""upload_file""; filename=""" + uploadFilePath + """" + ControlChars.CrLf)
         sb.Append("Content-Type: application/octet-stream" + ControlChars.CrLf)
         sb.Append(ControlChars.CrLf)
 
-        fileReader = New BinaryReader(File.OpenRead(strCaptchaFile))
+        fileReader = New BinaryReader(File.OpenRead(uploadFilePath))
 
         fileContent = fileReader.ReadBytes(CInt(fileReader.BaseStream.Length))
 
@@ -338,12 +336,9 @@ Public Class clsDevice
         'byte count for each 1/100 suze of item
         chunkSizeBytes = CInt(Math.Max(content.Length / 100, 51200))
 
-        bytesSent = 0
-
         MsgBox(requestStream.ToString)
         While byteCount < content.Length
             numBytesToSend = Math.Min(chunkSizeBytes, content.Length - byteCount)
-            bytesSent = bytesSent + numBytesToSend
             requestStream.Write(content, byteCount, numBytesToSend)
             byteCount = byteCount + chunkSizeBytes
         End While
@@ -363,7 +358,7 @@ Public Class clsDevice
 
     End Function
 
-    Public Function postCaptcha2(ByVal path As String, ByVal strApiKey As String, ByVal strCaptchaFile As String) As String
+    Public Function postGetInfoForm(ByVal path As String, ByVal strApiKey As String, ByVal uploadFilePath As String) As String
 
         Dim content As Byte()
         Dim tempContent As Byte()
@@ -476,11 +471,7 @@ Public Class clsDevice
 
         Try
             Dim headerLine As String = asHTML_upload2()
-            Dim webLine As WebClient = New WebClient
-            Dim target As New Uri(headerLine)
-
-            Dim extensionFile As String = "VERSION=4.1.52"
-            MsgBox(postCaptcha(headerLine, "", filepath))
+            MsgBox(postUploadForm(headerLine, "", filepath))
         Catch e As Exception
             MsgBox(e.Message)
         End Try

@@ -15,7 +15,7 @@ Public Class clsExtensionBuilder
         Dim sb As New StringBuilder
         With sb
             .AppendLine("usermanagementadd.ext_name=" & mMaster.extensionNumber)
-            .AppendLine("usermanagementadd.ext_type=" & CInt(1))
+            .AppendLine("usermanagementadd.ext_type=" & 1)
             .AppendLine("commit=1")
         End With
         Return sb.ToString

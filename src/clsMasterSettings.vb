@@ -142,28 +142,28 @@ Public Class clsMasterSettings
     ''' "extension.105.dnd". Sections are written in the order below.
     ''' </summary>
     Public Function buildConfigFile(Optional ByVal IncludeLineSettings As Boolean = False) As String
-        Dim VMProPurse = "extension." & Me.extensionNumber & "."
+        Dim extensionPrefix = "extension." & Me.extensionNumber & "."
 
         Dim buffstr As String
         ' Voicemail output is left out when the voicemail type is disabled. buffstr then starts as
         ' Nothing, and &= treats that as empty.
         If Me.UsermgmtVMSettings.voice_mail_type <> "voicemail_type_disable" Then
-            buffstr = Me.vms.Base_output_ToString(VMProPurse & "vms")
+            buffstr = Me.vms.Base_output_ToString(extensionPrefix & "vms")
         End If
-        buffstr &= Me.UserSettings.Base_output_ToString(VMProPurse & "usersettings")
-        buffstr &= Me.Redial.Base_output_ToString(VMProPurse & "redial")
-        buffstr &= Me.DND.Base_output_ToString(VMProPurse & "dnd")
-        buffstr &= Me.hold.Base_output_ToString(VMProPurse & "hold")
-        buffstr &= Me.QueueSettings.Base_output_ToString(VMProPurse & "usermgmtcallqueuesettings")
-        buffstr &= Me.usermgmtgensettings.Base_output_ToString(VMProPurse & "usermgmtgensettings")
-        buffstr &= Me.remoteSettings.Base_output_ToString(VMProPurse & "usermgmtremotesettings")
-        buffstr &= Me.sipAdvSettings.Base_output_ToString(VMProPurse & "usermgmtsipadvsettings")
-        buffstr &= Me.sipSettings.Base_output_ToString(VMProPurse & "usermgmtsipsettings")
-        buffstr &= Me.UsermgmtVMSettings.Base_output_ToString(VMProPurse & "usermgmtvmsettings")
+        buffstr &= Me.UserSettings.Base_output_ToString(extensionPrefix & "usersettings")
+        buffstr &= Me.Redial.Base_output_ToString(extensionPrefix & "redial")
+        buffstr &= Me.DND.Base_output_ToString(extensionPrefix & "dnd")
+        buffstr &= Me.hold.Base_output_ToString(extensionPrefix & "hold")
+        buffstr &= Me.QueueSettings.Base_output_ToString(extensionPrefix & "usermgmtcallqueuesettings")
+        buffstr &= Me.usermgmtgensettings.Base_output_ToString(extensionPrefix & "usermgmtgensettings")
+        buffstr &= Me.remoteSettings.Base_output_ToString(extensionPrefix & "usermgmtremotesettings")
+        buffstr &= Me.sipAdvSettings.Base_output_ToString(extensionPrefix & "usermgmtsipadvsettings")
+        buffstr &= Me.sipSettings.Base_output_ToString(extensionPrefix & "usermgmtsipsettings")
+        buffstr &= Me.UsermgmtVMSettings.Base_output_ToString(extensionPrefix & "usermgmtvmsettings")
         ' Line settings are written only when asked for and when they were read in.
         If IncludeLineSettings = True Then
             If Not Me.lineSetting Is Nothing Then
-                buffstr &= Me.lineSetting.Base_output_ToString(VMProPurse & "linesettings")
+                buffstr &= Me.lineSetting.Base_output_ToString(extensionPrefix & "linesettings")
             End If
         End If
         Return buffstr
@@ -227,7 +227,7 @@ Public Class clsMasterSettings
     Private Function getScript_For_Extension(ByVal quadroScript As String) As String
         Dim save As Boolean = True
         If mLocalExtensionScript = "" Then
-            For Each x In quadroScript.Split(ChrW(10))
+            For Each x In quadroScript.Split(ControlChars.Lf)
                 Dim extension As String = Trim(x.Split(".")(0))
                 ' Comparing only the last nine characters still matches when other characters
                 ' precede "extension".

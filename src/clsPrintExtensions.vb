@@ -30,9 +30,7 @@ Public Class clsPrintExtensions
             yPos += mFont.GetHeight(ev.Graphics)
             .Graphics.DrawLine(linePen, leftMargin, yPos, rightMargin, yPos)
             .Graphics.DrawString(Now.ToLongDateString, mFont, Brushes.Black, leftMargin + 20, yPos)
-            Dim fontConsolas As Font = New Font("arial", 8, FontStyle.Regular)
             yPos += mFont.GetHeight(ev.Graphics) / 1.5
-            fontConsolas.Dispose()
         End With
         Brush.Dispose()
         linePen.Dispose()
@@ -41,23 +39,19 @@ Public Class clsPrintExtensions
 
     Private Sub PrintFooter(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Me.yPos = ev.MarginBounds.Bottom - 10
-        Dim Brush As New SolidBrush(Color.Black)
         Dim linePen As New Pen(Color.Black)
         With ev
             .Graphics.DrawLine(linePen, leftMargin, Me.yPos, rightMargin, Me.yPos)
         End With
-        Brush.Dispose()
         linePen.Dispose()
     End Sub
 
     Private Sub printBody(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Dim linesAvailable As Single = 0
-        Dim code128Text As String
         Dim count As Integer
         leftMargin = ev.MarginBounds.Left
         topMargin = ev.MarginBounds.Top
         rightMargin = ev.MarginBounds.Right
-        code128Text = Nothing
         count = 0
 
 

@@ -1,4 +1,3 @@
-Imports QuadroExtensionManager.clsObjectBuilder
 ''' <summary>
 ''' Settings read from the "usersettings" section of a device script. Every property marked
 ''' QuadroSetting is exposed as text, including those backed by a Boolean.
@@ -230,13 +229,13 @@ End Class
         End Set
     End Property
 
-    Private mNotifyViaSMSs As Boolean = False
+    Private mNotifyViaSMS As Boolean = False
     <QuadroSetting()> Public Property notifyViaSMS() As String
         Get
-            notifyViaSMS = mNotifyViaSMSs.ToString
+            notifyViaSMS = mNotifyViaSMS.ToString
         End Get
         Set(ByVal value As String)
-            setObject(mNotifyViaSMSs, value)
+            setObject(mNotifyViaSMS, value)
         End Set
     End Property
 
@@ -274,15 +273,13 @@ End Class
     End Property
 
 
-    Private mringingIndicaiton As Boolean = False
+    Private mringingIndication As Boolean = False
     <QuadroSetting()> Public Property ringingIndication() As String
         Get
-            ' The backing field is spelled mringingIndicaiton; the property name is
-            ' ringingIndication.
-            ringingIndication = mringingIndicaiton.ToString
+            ringingIndication = mringingIndication.ToString
         End Get
         Set(ByVal value As String)
-            setObject(mringingIndicaiton, value)
+            setObject(mringingIndication, value)
         End Set
     End Property
 
@@ -520,13 +517,13 @@ End Class
     End Property
 
 
-    Private mSymmertricRTP As Boolean = False
+    Private mSymmetricRTP As Boolean = False
     <QuadroSetting()> Public Property symmetricRTP() As String
         Get
-            symmetricRTP = mSymmertricRTP.ToString
+            symmetricRTP = mSymmetricRTP.ToString
         End Get
         Set(ByVal value As String)
-            setObject(mSymmertricRTP, value)
+            setObject(mSymmetricRTP, value)
         End Set
     End Property
 

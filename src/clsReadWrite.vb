@@ -7,7 +7,7 @@ Public Class clsReadWrite
     Private mVersionNumber As String = ""
     Private mExtensionNumber As String = ""
     Private mExtensionCollection As clsCustomCollection
-    Private QuadroCR As Char = Convert.ToChar(10)
+    Private QuadroLF As Char = ControlChars.Lf
 
 
     Public ReadOnly Property Version As String
@@ -60,15 +60,15 @@ Public Class clsReadWrite
     ''' </summary>
     Private Sub ReadVersionNumber(ByVal s As String)
 
-        For Each itr In s.Split(ChrW(10))
+        For Each itr In s.Split(ControlChars.Lf)
             If Strings.Left(Strings.LCase(itr), 7) = "version" Then
 
-                mVersionNumber = CStr(itr.Split("="c)(1))
+                mVersionNumber = itr.Split("="c)(1)
                 Dim buildstr As String = ""
                 ' Lines split on LF can keep a trailing CR, which is dropped here.
                 For Each ch In mVersionNumber
 
-                    If Convert.ToInt32(ch) <> 13 Then
+                    If ch <> ControlChars.Cr Then
                         buildstr &= ch
                     End If
 
@@ -84,7 +84,7 @@ Public Class clsReadWrite
     ''' </summary>
     Private Function readinExtensions(ByVal s As String) As Collection
         Dim extensionCol As New Collection
-        For Each itr In s.Split(ChrW(10))
+        For Each itr In s.Split(ControlChars.Lf)
             Try
                 Dim extension As String = Trim(itr.Split("."c)(0))
                 extension = Strings.Right(extension, Len("extension"))
@@ -113,11 +113,11 @@ Public Class clsReadWrite
     Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String,
                                    Optional ByVal ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As StreamWriter
+        Dim objWriter As StreamWriter
         Try
-            objReader = New StreamWriter(FullPath, False, Encoding.Default)
-            objReader.Write(strData)
-            objReader.Close()
+            objWriter = New StreamWriter(FullPath, False, Encoding.Default)
+            objWriter.Write(strData)
+            objWriter.Close()
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message

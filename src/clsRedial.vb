@@ -46,7 +46,7 @@
     <QuadroSetting()> _
     Public Property noAnswerTimeout As String
         Get
-            Return CStr(mNoAnswerTimeout)
+            Return mNoAnswerTimeout
         End Get
         Set(ByVal value As String)
             mNoAnswerTimeout = value

@@ -10,7 +10,6 @@ Public Class clsSaveBuild
         If version = "" Then
             Throw New Exception("Invalid Quadro Version!")
         End If
-        mVersion = version
         ' Each output file starts with this header once, so it holds "VERSION=" plus the given
         ' version and a CRLF; for example, version "X" becomes "VERSION=X" followed by a line
         ' break.
@@ -151,7 +150,6 @@ Public Class clsSaveBuild
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function FolderBrowerDialog() As String
-        Dim browse As String = ""
         ' On cancel, the path comes back as the new dialog's SelectedPath, which is an empty
         ' string.
         Dim p As New FolderBrowserDialog

@@ -6,11 +6,11 @@ Partial Public Class frmMain
         Try
             ' If an entry is Nothing, the loop stops there and the remaining selected items keep
             ' their old value.
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
                 ' CStr of a Boolean stores the text "True" or "False", not a Boolean, so this
                 ' field holds a string.
-                itmDevice.DND.dnd_notify_on = CStr(CBool(sender.checked))
+                ext.DND.dnd_notify_on = CStr(CBool(sender.checked))
             Next
         Catch ex As Exception
             ' The trailing number tells which handler raised the message: 4 through 11 in this
@@ -21,10 +21,10 @@ Partial Public Class frmMain
 
     Private Sub cmboNoAnswerTimeOut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmboNoAnswerTimeOut.SelectedIndexChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
                 ' The combo's text is stored as it is, so an empty text stores an empty string.
-                itmDevice.Redial.noAnswerTimeout = CStr(sender.text)
+                ext.Redial.noAnswerTimeout = CStr(sender.text)
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "5")
@@ -33,9 +33,9 @@ Partial Public Class frmMain
 
     Private Sub chkWaitingService_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWaitingService.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                itmDevice.Redial.waitingService = CStr(CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                ext.Redial.waitingService = CStr(CBool(sender.checked))
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "6")
@@ -44,9 +44,9 @@ Partial Public Class frmMain
 
     Private Sub cmbRedialInterval_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbRedialInterval.SelectedIndexChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                itmDevice.Redial.redialInterval = CStr(sender.text)
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                ext.Redial.redialInterval = CStr(sender.text)
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "7")
@@ -55,9 +55,9 @@ Partial Public Class frmMain
 
     Private Sub cmbRedialPeriod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbRedialPeriod.SelectedIndexChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                itmDevice.Redial.redialPeriod = CStr(sender.text)
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                ext.Redial.redialPeriod = CStr(sender.text)
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "8")
@@ -69,9 +69,9 @@ Partial Public Class frmMain
 #Region "HoldItemSetting"
     Private Sub chkHoldService_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHoldService.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                itmDevice.hold.holdService = CStr(CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                ext.hold.holdService = CStr(CBool(sender.checked))
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "9")
@@ -80,9 +80,9 @@ Partial Public Class frmMain
 
     Private Sub cmbHoldStates_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbHoldStates.SelectedIndexChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                itmDevice.hold.holdStates = CStr(sender.text)
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                ext.hold.holdStates = CStr(sender.text)
             Next
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "10")
@@ -95,9 +95,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub cmbDND_Duration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDND_Duration.SelectedIndexChanged
         Try
-            ' SelLstItem is converted directly, so an item that is not a clsMasterSettings raises
-            ' an exception and shows message 11.
-            Dim item As clsMasterSettings = CType(SelLstItem, clsMasterSettings)
+            Dim item As clsMasterSettings = SelLstItem()
             If item Is Nothing Then Exit Sub
             item.DND.dnd_duration = CStr(sender.text)
         Catch ex As Exception
@@ -123,13 +121,13 @@ Partial Public Class frmMain
             If itmUserSettings Is Nothing Then Exit Sub
             If TypeOf sender.SourceControl Is TextBox Then
                 Dim txt As TextBox = CType(sender.sourcecontrol, TextBox)
-                applyChanges(CStr(txt.Tag), CStr(txt.Text))
+                applyChanges(CStr(txt.Tag), txt.Text)
 
             End If
 
             If TypeOf sender.sourcecontrol Is ComboBox Then
                 Dim cmb As ComboBox = CType(sender.sourcecontrol, ComboBox)
-                applyChanges(CStr(cmb.Tag), CStr(cmb.Text))
+                applyChanges(CStr(cmb.Tag), cmb.Text)
 
             End If
 
@@ -137,7 +135,7 @@ Partial Public Class frmMain
                 Dim chk As CheckBox = CType(sender.sourcecontrol, CheckBox)
                 ' A checkbox passes a Boolean, while text boxes and combo boxes pass their text as
                 ' a String.
-                applyChanges(CStr(chk.Tag), CBool(chk.Checked))
+                applyChanges(CStr(chk.Tag), chk.Checked)
 
             End If
             ' This message appears whenever the Tag and selection checks pass, whatever the
@@ -158,7 +156,7 @@ Partial Public Class frmMain
                 Dim ItmUser As clsMasterSettings = lstViewItems.Items.Item(i).Tag
                 If Not ItmUser Is Nothing Then
 
-                    ItmUser.ApplySettingsChanges(CStr(name), value)
+                    ItmUser.ApplySettingsChanges(name, value)
 
                 End If
 
@@ -171,11 +169,11 @@ Partial Public Class frmMain
 
     Private Sub chksendVMviaEmail_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chksendVMviaEmail.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
                 ' If any entry from getItems() is Nothing, the handler leaves at once, so later
                 ' items are not updated and the panel below keeps its old state.
-                Me.control_Selected(itmDevice.vms.sendVMViaEmail, CBool(sender.checked))
+                Me.control_Selected(ext.vms.sendVMViaEmail, CBool(sender.checked))
             Next
             pnlEmail.Enabled = CBool(sender.checked)
         Catch ex As Exception
@@ -225,9 +223,9 @@ Partial Public Class frmMain
 
     Private Sub chkRingingIndication_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRingingIndication.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.ringingIndication, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.ringingIndication, CBool(sender.checked))
             Next
             ' Here the order is reversed: the panel changes only when an item is selected, and
             ' only after the loop has finished.
@@ -241,10 +239,10 @@ Partial Public Class frmMain
 
     Private Sub cmbmaxMailDuration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbmaxMailDuration.SelectedIndexChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
                 ' This field gets the combo's text rather than a Boolean.
-                Me.control_Selected(itmDevice.vms.maxMailDuration, sender.text)
+                Me.control_Selected(ext.vms.maxMailDuration, sender.text)
             Next
         Catch ex As Exception
 
@@ -253,9 +251,9 @@ Partial Public Class frmMain
 
     Private Sub chkaskpassword_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkaskpassword.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.askPassword, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.askPassword, CBool(sender.checked))
             Next
         Catch ex As Exception
 
@@ -264,9 +262,9 @@ Partial Public Class frmMain
 
     Private Sub chkAskRemotePassword_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAskRemotePassword.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.askRemotePassword, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.askRemotePassword, CBool(sender.checked))
             Next
         Catch ex As Exception
 
@@ -275,9 +273,9 @@ Partial Public Class frmMain
 
     Private Sub chkSendWelcome_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSendWelcome.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.sendWelcome, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.sendWelcome, CBool(sender.checked))
             Next
         Catch ex As Exception
 
@@ -286,9 +284,9 @@ Partial Public Class frmMain
 
     Private Sub chkPlayVMHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPlayVMHelp.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.playVMHelp, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.playVMHelp, CBool(sender.checked))
             Next
         Catch ex As Exception
 
@@ -297,9 +295,9 @@ Partial Public Class frmMain
 
     Private Sub chkAutoPlayMail_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoPlayMail.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.autoPlayMail, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.autoPlayMail, CBool(sender.checked))
             Next
         Catch ex As Exception
 
@@ -308,9 +306,9 @@ Partial Public Class frmMain
 
     Private Sub chkSendMailsCount_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSendMailsCount.CheckedChanged
         Try
-            For Each itmDevice As clsMasterSettings In getItems()
-                If itmDevice Is Nothing Then Exit Sub
-                Me.control_Selected(itmDevice.vms.sendMailsCount, CBool(sender.checked))
+            For Each ext As clsMasterSettings In getItems()
+                If ext Is Nothing Then Exit Sub
+                Me.control_Selected(ext.vms.sendMailsCount, CBool(sender.checked))
             Next
         Catch ex As Exception
 

@@ -11,8 +11,7 @@ Partial Public Class frmMain
             End With
             ' Any result other than OK returns an empty string.
             If op.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim fileL As String = op.FileName
-                Return fileL
+                Return op.FileName
             Else
                 Return ""
             End If
@@ -28,7 +27,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub deleteExts()
-        Dim tempListview As ListViewItem
         Dim tempExt As clsMasterSettings
         ' The loop runs over list rows by index and removes only from mCustomCollection. The rows
         ' stay in place during the loop, so the indexes remain valid until fillFromcollection
@@ -55,7 +53,7 @@ Partial Public Class frmMain
 
     Private Sub mCustomCollection_ItemAddedToCollection(ByVal item As clsMasterSettings) Handles mCustomCollection.ItemAddedToCollection
 
-        addproductsToListView(item)
+        addExtensionToListView(item)
     End Sub
 
     Private Sub mCustomCollection_ItemsCleared() Handles mCustomCollection.ItemsCleared
@@ -129,16 +127,15 @@ Partial Public Class frmMain
     Private Sub ExtentionConfigFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtentionConfigFileToolStripMenuItem.Click, cmdToolSaveToolStrip.Click
         Dim tempextension As clsMasterSettings = SelLstItem()
         If tempextension Is Nothing Then Exit Sub
-        Dim quadroVersion As String
         Dim tempFilePath As String
-        Dim clsSave As clsSaveBuild
-        clsSave = New clsSaveBuild(txtQuadroVersion.Text)
+        Dim saveExt As clsSaveBuild
+        saveExt = New clsSaveBuild(txtQuadroVersion.Text)
         Try
 
 
             ' The suggested file name is built from display name, number and a fixed suffix, for
             ' example "Reception_201_QuadroSettings".
-            tempFilePath = clsSave.SaveFileDialogPath(tempextension.UserSettings.UserDisplayName + "_" + CStr(tempextension.extensionNumber) + "_QuadroSettings", "Quadro Config File (*.txt)|*.txt")
+            tempFilePath = saveExt.SaveFileDialogPath(tempextension.UserSettings.UserDisplayName + "_" + CStr(tempextension.extensionNumber) + "_QuadroSettings", "Quadro Config File (*.txt)|*.txt")
             ' The version is checked only after a path has been chosen, so cancelling the dialog
             ' never shows the version error.
             If tempFilePath <> "" Then
@@ -163,9 +160,9 @@ Partial Public Class frmMain
         Try
             If mCustomCollection.Count = 0 Then Throw New Exception("Nothing to Save")
             Dim filePath As String
-            Dim clsSave As clsSaveBuild
-            clsSave = New clsSaveBuild(txtQuadroVersion.Text)
-            filePath = clsSave.SaveFileDialogPath("", "Quadro Config File (*.txt)|*.txt")
+            Dim saveExt As clsSaveBuild
+            saveExt = New clsSaveBuild(txtQuadroVersion.Text)
+            filePath = saveExt.SaveFileDialogPath("", "Quadro Config File (*.txt)|*.txt")
             If filePath <> "" Then
                 If txtQuadroVersion.Text = "" Then
                     Throw New Exception("Please enter a valid quadro version!")
@@ -279,10 +276,10 @@ Partial Public Class frmMain
     ''' anything else must be numeric. For example, "" → True, "Default" → True, "12" → True, "12a"
     ''' → False.
     ''' </summary>
-    Private Function validNumber(ByVal sender As String) As Boolean
-        If Trim(sender) <> "" Then
-            If LCase(sender) = "default" Then Return True
-            If Not IsNumeric(sender) Then Return False
+    Private Function validNumber(ByVal value As String) As Boolean
+        If Trim(value) <> "" Then
+            If LCase(value) = "default" Then Return True
+            If Not IsNumeric(value) Then Return False
         Else
             Return True
         End If
@@ -484,7 +481,7 @@ Partial Public Class frmMain
         Catch ex As Exception
             ' The trailing 1 tells this handler's error apart from the 2 and 3 shown by the next
             ' two handlers.
-            MsgBox(ex.Message + vbNewLine & CStr(1))
+            MsgBox(ex.Message + vbNewLine & "1")
         End Try
     End Sub
 
@@ -499,7 +496,7 @@ Partial Public Class frmMain
                 End With
             Next
         Catch ex As Exception
-            MsgBox(ex.Message + vbNewLine & CStr(2))
+            MsgBox(ex.Message + vbNewLine & "2")
         End Try
     End Sub
 
@@ -514,7 +511,7 @@ Partial Public Class frmMain
                 End With
             Next
         Catch ex As Exception
-            MsgBox(ex.Message + vbNewLine & CStr(3))
+            MsgBox(ex.Message + vbNewLine & "3")
         End Try
     End Sub
 

@@ -22,8 +22,8 @@ Partial Public Class frmMain
                     ' the cast throw, which stops the loop and skips the count message.
                     Dim mSetting As clsMasterSettings = CType(lstViewItems.Items(i).Tag, clsMasterSettings)
                     Dim mSavefileName As String = mFolder & "\" & mSaveBuild.asExtensionFilename(mSetting)
-                    Dim mXML As String = mSaveBuild.BuildLCF(mSetting, True)
-                    mSaveBuild.SaveToDisk(mXML, mSavefileName)
+                    Dim configText As String = mSaveBuild.BuildLCF(mSetting, True)
+                    mSaveBuild.SaveToDisk(configText, mSavefileName)
                     ' Counts only the files written in this run, so it is zero when no rows are
                     ' selected, and the message still appears.
                     mSaved += 1
@@ -38,8 +38,8 @@ Partial Public Class frmMain
         Try
             ' The path is relative to the program folder, and a missing file is reported through
             ' the message box.
-            Dim mPath As String = Application.StartupPath & "\documents\Quadro Manager.pdf"
-            Process.Start(mPath)
+            Dim manualPath As String = Application.StartupPath & "\documents\Quadro Manager.pdf"
+            Process.Start(manualPath)
         Catch Ex As Exception
             MsgBox(Ex.Message)
         End Try

@@ -59,7 +59,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub txtSipReg_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSipRegistration.CheckedChanged
+    Private Sub chkSipRegistration_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSipRegistration.CheckedChanged
         Try
             If SelLstItem() Is Nothing Then
                 Return

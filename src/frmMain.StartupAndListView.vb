@@ -14,18 +14,18 @@ Partial Public Class frmMain
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Dim ExportFilename As String
+        Dim argument As String
         Try
 
             ' A "/u=<path>" argument starts msiexec on that path and ends this process before any
             ' settings, splash or edition check run. An argument without "=" makes Split(...)(1)
             ' throw, which lands in the non-critical message below.
             Dim aCmdLine As String() = Environment.GetCommandLineArgs()
-            For Each ExportFilename In aCmdLine
+            For Each argument In aCmdLine
 
                 ' Examine args  here
-                If ExportFilename.Split("=")(0).ToLower = "/u" Then
-                    Dim fileLocation As String = ExportFilename.Split("=")(1)
+                If argument.Split("=")(0).ToLower = "/u" Then
+                    Dim fileLocation As String = argument.Split("=")(1)
                     Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.System) 'c:\windows\system32
 
                     ' /i = install
@@ -168,7 +168,7 @@ Partial Public Class frmMain
 
         For Each item As clsMasterSettings In mCustomCollection
 
-            addproductsToListView(item)
+            addExtensionToListView(item)
         Next
         mCustomCollection.checkItemCount()
     End Sub
@@ -186,7 +186,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub addproductsToListView(ByVal item As clsMasterSettings)
+    Private Sub addExtensionToListView(ByVal item As clsMasterSettings)
         Try
 
             Dim lstItm As ListViewItem = returnListItem(item)
@@ -202,10 +202,10 @@ Partial Public Class frmMain
         Try
             For x As Integer = 0 To lstViewItems.Items.Count - 1
                 Dim listitem As ListViewItem = lstViewItems.Items(x)
-                Dim itemprod As clsMasterSettings = listitem.Tag
+                Dim listExtension As clsMasterSettings = listitem.Tag
                 ' Is compares references, so only the exact instance stored in Tag is selected and
                 ' every other row is deselected.
-                If itemprod Is item Then
+                If listExtension Is item Then
                     lstViewItems.Items(x).Selected = True
                 Else
                     lstViewItems.Items(x).Selected = False

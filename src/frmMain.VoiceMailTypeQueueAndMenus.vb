@@ -15,7 +15,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub rdoDisableVoiceMail_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoDisableVoiceMail.CheckedChanged
         Try
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
             ' With no selected extension there is no settings object to update.
             If SelLstItem() Is Nothing Then Exit Sub
             ' This handler also runs when Disable is unchecked by choosing another option, so the
@@ -29,8 +29,8 @@ Partial Public Class frmMain
 
                     ' Each list item's Tag holds its clsMasterSettings, which is the object that
                     ' is saved and printed.
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
 
                         ' CheckedChanged also fires when the button is unchecked, so only the
                         ' button that becomes checked writes its value.
@@ -52,7 +52,7 @@ Partial Public Class frmMain
     Private Sub rdoUseInternalVoiceMail_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoUseInternalVoiceMail.CheckedChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
 
             If SelLstItem() Is Nothing Then Exit Sub
 
@@ -61,8 +61,8 @@ Partial Public Class frmMain
 
                 If lstViewItems.Items(i).Selected = True Then
 
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
 
                         If sender.checked = True Then
                             control_Selected(.voice_mail_type, "voicemail_type_internal")
@@ -82,7 +82,7 @@ Partial Public Class frmMain
     Private Sub rdoExtVoice_mail_type_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoExtVoice_mail_type.CheckedChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
             If SelLstItem() Is Nothing Then Exit Sub
             ' The panel follows this button's state, so it is disabled again when another option
             ' is chosen.
@@ -92,8 +92,8 @@ Partial Public Class frmMain
 
                 If lstViewItems.Items(i).Selected = True Then
 
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
 
                         If sender.checked = True Then
                             control_Selected(.extvoice_mail_type, "voicemail_type_extindependent")
@@ -112,7 +112,7 @@ Partial Public Class frmMain
     Private Sub rdoProxyControlledMailBoxType_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdoProxyControlledMailBoxType.CheckedChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
 
             If SelLstItem() Is Nothing Then Exit Sub
             ' The panel follows this button's state, so it is disabled again when another option
@@ -124,8 +124,8 @@ Partial Public Class frmMain
 
                 If lstViewItems.Items(i).Selected = True Then
 
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
                         control_Selected(.extvoice_mail_type, "voicemail_type_extonproxy")
                     End With
                 End If
@@ -140,15 +140,15 @@ Partial Public Class frmMain
         Try
 
             If SelLstItem() Is Nothing Then Exit Sub
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
 
             Dim i As Integer
             For i = 0 To lstViewItems.Items.Count - 1
 
                 If lstViewItems.Items(i).Selected = True Then
 
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
                         control_Selected(.VoiceMailURI, sender.text)
                     End With
 
@@ -164,14 +164,14 @@ Partial Public Class frmMain
         Try
             If SelLstItem() Is Nothing Then Exit Sub
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
             Dim i As Integer
             For i = 0 To lstViewItems.Items.Count - 1
 
                 If lstViewItems.Items(i).Selected = True Then
 
-                    xmlMyClss = lstViewItems.Items(i).Tag
-                    With xmlMyClss.UsermgmtVMSettings
+                    ext = lstViewItems.Items(i).Tag
+                    With ext.UsermgmtVMSettings
                         control_Selected(.MailBoxURI, sender.text)
                     End With
 
@@ -200,15 +200,15 @@ Partial Public Class frmMain
     Private Sub chkcallQueueEnable_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkcallQueueEnable.CheckedChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
 
-            For Each xmlMyClss In getItems()
+            For Each ext In getItems()
 
                 ' A Nothing entry ends the handler, which also leaves grpQueueSettings in its
                 ' previous enabled state.
-                If xmlMyClss Is Nothing Then Exit Sub
+                If ext Is Nothing Then Exit Sub
 
-                With xmlMyClss.QueueSettings
+                With ext.QueueSettings
                     control_Selected(.callQueueEnable, CBool(sender.checked))
                 End With
 
@@ -227,7 +227,7 @@ Partial Public Class frmMain
     Private Sub txtCallQueueSize_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallQueueSize.TextChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
             If SelLstItem() Is Nothing Then Exit Sub
 
             ' This runs on every keystroke; non-numeric text raises the message below and is never
@@ -236,11 +236,11 @@ Partial Public Class frmMain
                 Throw New Exception("Please enter numeric data only")
             End If
 
-            For Each xmlMyClss In getItems()
+            For Each ext In getItems()
 
-                If xmlMyClss Is Nothing Then Exit Sub
+                If ext Is Nothing Then Exit Sub
 
-                With xmlMyClss.QueueSettings
+                With ext.QueueSettings
                     control_Selected(.callqueuesize, sender.text)
                 End With
 
@@ -255,7 +255,7 @@ Partial Public Class frmMain
     Private Sub txtCallQueueappearance_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallQueueappearance.TextChanged
         Try
 
-            Dim xmlMyClss As clsMasterSettings
+            Dim ext As clsMasterSettings
 
             If SelLstItem() Is Nothing Then Exit Sub
 
@@ -264,11 +264,11 @@ Partial Public Class frmMain
                 Throw New Exception("Please enter numeric data only")
             End If
 
-            For Each xmlMyClss In getItems()
+            For Each ext In getItems()
 
-                If xmlMyClss Is Nothing Then Exit Sub
+                If ext Is Nothing Then Exit Sub
 
-                With xmlMyClss.QueueSettings
+                With ext.QueueSettings
                     control_Selected(.callqueueappearance, sender.text)
                 End With
 

@@ -1,7 +1,3 @@
-Imports QuadroExtensionManager.Helper
-Imports QuadroExtensionManager.clsPresenceStatus
-Imports QuadroExtensionManager.ENUMS
-Imports QuadroExtensionManager.OctoGateWayService
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

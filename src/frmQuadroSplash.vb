@@ -13,9 +13,9 @@ Public Class frmQuadroSplash
             ' Index 0 is "Any", so a model is always selected and the empty check below only
             ' catches a cleared selection.
             cmbSelectModel.SelectedIndex = 0
-            Dim _ld As New clsLoadSettings
+            Dim loadSettings As New clsLoadSettings
 
-            Version.Text = System.String.Format("Version: " & _ld.AppVersion)
+            Version.Text = System.String.Format("Version: " & loadSettings.AppVersion)
             Copyright.Text = My.Application.Info.Copyright & " -" & Now.Year
         Catch ex As Exception
             'do nothing
@@ -33,11 +33,11 @@ Public Class frmQuadroSplash
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
-            Dim _sStr As String = cmbSelectModel.Text
-            If _sStr = "" Then
+            Dim modelText As String = cmbSelectModel.Text
+            If modelText = "" Then
                 Throw New Exception("Please select a quadro model from the combo-box")
             Else
-                SelectedModel = _sStr
+                SelectedModel = modelText
                 Me.Close()
             End If
         Catch ex As Exception
